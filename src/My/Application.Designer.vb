@@ -1,0 +1,12 @@
+Option Strict On
+Option Explicit On
+
+Namespace My
+
+    Partial Friend Class MyApplication
+
+        Protected Overrides Sub OnCreateMainForm()
+            Me.MainForm = Global.CM64.frmCM_64
+        End Sub
+    End Class
+End Namespace
