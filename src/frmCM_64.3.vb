@@ -57,6 +57,12 @@ Partial Public Class frmCM_64
 		End If
 	End Sub
 
+	Private Sub mnuDrv_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuDrv.Click
+		frmDrv.ShowDialog()
+		' frmDrv hides rather than closes, and Mono re-enables this window only when a modal form closes.
+		Me.Enabled = True
+	End Sub
+
 	Public Sub mnuExit_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuExit.Click
 		Application.Exit()
 	End Sub

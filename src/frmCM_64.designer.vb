@@ -80,7 +80,9 @@ Partial Class frmCM_64
     Public WithEvents _lblChanel_17 As System.Windows.Forms.Label
     Public WithEvents _lblChanel_16 As System.Windows.Forms.Label
     Public WithEvents _fraGroup_2 As System.Windows.Forms.GroupBox
+    Public WithEvents mnuDrv As System.Windows.Forms.ToolStripMenuItem
 #End Region
+
     'Required by the Windows Form Designer
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmCM_64))
@@ -89,6 +91,7 @@ Partial Class frmCM_64
         Me.tmrOn = New System.Windows.Forms.Timer(Me.components)
         Me.MainMenu1 = New System.Windows.Forms.MenuStrip()
         Me.mnuFile = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuDrv = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuExit = New System.Windows.Forms.ToolStripMenuItem()
         Me.picSwOn = New System.Windows.Forms.PictureBox()
         Me.picSwOff = New System.Windows.Forms.PictureBox()
@@ -111,8 +114,9 @@ Partial Class frmCM_64
         'MainMenu1
         '
         Me.mnuFile.Text = "ファイル"
+        Me.mnuDrv.Text = "デバイス名の設定"
         Me.mnuExit.Text = "終了"
-        Me.mnuFile.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuExit})
+        Me.mnuFile.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuDrv, Me.mnuExit})
         Me.MainMenu1.Items.Add(Me.mnuFile)
         '
         'picSwOn, picSwOff, picLampOn, picLampOff: hidden, they hold the images

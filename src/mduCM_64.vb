@@ -85,6 +85,7 @@ Module mduCM_64
             frmDrv.Text = "Select device name"
             frmDrv.lblDrvName.Text = "DeviceName"
             frmDrv.lblDrvNameSet.Text = "Input the device name."
+            frmCM_64.mnuDrv.Text = "Select device name"
 
             frmCM_64.mnuFile.Text = "File"
             frmCM_64.mnuExit.Text = "Exit"

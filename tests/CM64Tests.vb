@@ -145,13 +145,29 @@ Public Class CM64Tests
         Assert.NotEqual(DIO_ERR_SUCCESS, DioInpBit(id, 0, data))
     End Sub
 
+    <Fact>
+    Public Sub SelectDeviceNameOpensTheTypedDevice()
+        Dim form As frmCM_64 = Start()
+        Dim data As Byte
+        WhenShown(Forms.frmDrv, Sub()
+                                    Forms.frmDrv.txtDrvName.Text = "DIO001"
+                                    Forms.frmDrv.cmdDrvNameOK.PerformClick()
+                                End Sub)
+        form.mnuDrv.PerformClick()
+        Assert.False(Forms.frmDrv.Visible)
+        Assert.True(form.Enabled)
+        Assert.Equal(DIO_ERR_SUCCESS, DioEchoBackBit(form.id, 3, data))
+        Assert.Equal(1, data)
+    End Sub
+
     <Theory>
-    <InlineData("ja_JP.UTF-8", "ファイル", "終了")>
-    <InlineData("en_US.UTF-8", "File", "Exit")>
-    Public Sub CaptionsFollowTheUsersLanguage(ByVal lang As String, ByVal file As String, ByVal [exit] As String)
+    <InlineData("ja_JP.UTF-8", "ファイル", "デバイス名の設定", "終了")>
+    <InlineData("en_US.UTF-8", "File", "Select device name", "Exit")>
+    Public Sub CaptionsFollowTheUsersLanguage(ByVal lang As String, ByVal file As String, ByVal drv As String, ByVal [exit] As String)
         Environment.SetEnvironmentVariable("LANG", lang)
         Dim form As frmCM_64 = Start()
         Assert.Equal(file, form.mnuFile.Text)
+        Assert.Equal(drv, form.mnuDrv.Text)
         Assert.Equal([exit], form.mnuExit.Text)
     End Sub
 End Class
