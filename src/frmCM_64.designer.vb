@@ -83,7 +83,7 @@ Partial Class frmCM_64
     Public WithEvents mnuDrv As System.Windows.Forms.ToolStripMenuItem
 #End Region
 
-    'Required by the Windows Form Designer
+    'The following procedure is required by the Windows Form Designer
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmCM_64))
         Me.components = New System.ComponentModel.Container()
