@@ -31,12 +31,12 @@ Partial Public Class DeviceListDialog
             ' Writes each queried name straight into frmCM_64.DeviceName, so it holds the last one
             ' queried until Select overwrites it.
             errCode = DioQueryDeviceName(nodeCount, frmCM_64.DeviceName, Errstr)
-            If errCode <> 0 Then
+            If errCode <> DIO_ERR_SUCCESS Then
                 Exit For
             End If
 
             errCode = DioGetDeviceInfo(Errstr, 0, nodeType, 0, 0)
-            If errCode <> 0 Then
+            If errCode <> DIO_ERR_SUCCESS Then
                 Exit For
             End If
 

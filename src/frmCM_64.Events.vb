@@ -21,7 +21,7 @@ Partial Public Class frmCM_64
         wRtn = DioInit(DeviceName, id)
         ' A failed DioInit only shows a message; loading continues and the timer still starts with
         ' this id.
-        If wRtn <> 0 Then
+        If wRtn <> DIO_ERR_SUCCESS Then
             DioGetErrorString(wRtn, wAns)
             MsgBox("DioInit: " & wAns)
         End If

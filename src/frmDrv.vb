@@ -21,7 +21,7 @@ Partial Friend Class frmDrv
 
 		'エラーならメッセージ出し
 		If wRtn <> DIO_ERR_SUCCESS Then
-			MsgBox(fncLoadString(CShort(3)) & (txtDrvName.Text))
+			MsgBox(fncLoadString(STR_INVALID_DEVICE_NAME) & txtDrvName.Text)
 		Else
 			'デバイス名設定成功ならフォームを隠す
 			Me.Hide()
