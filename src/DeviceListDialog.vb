@@ -10,41 +10,40 @@ Partial Public Class DeviceListDialog
     End Sub
 
     Private Sub DeviceListDialog_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim nodeCount As Short
-        Dim deviceName As String
-        Dim Errstr As String
-        Dim nodeType As Integer
+        Dim deviceIndex As Short
+        Dim productName As String
+        Dim deviceType As Integer
         Dim errCode As Integer
         Dim listitem As ListViewItem
 
-        nodeType = 0
+        deviceType = 0
 
-        ' Errstr receives the product name; it is then passed to DioGetDeviceInfo and shown in the
+        ' DioQueryDeviceName fills productName; it is then passed to DioGetDeviceInfo and shown in the
         ' second column.
-        Errstr = New String(" "c, 256)
+        productName = New String(" "c, 256)
 
         DeviceListView.FullRowSelect = True
 
         ' Indices 0 to 16 are queried; the first error ends the scan, so later devices are not
         ' listed.
-        For nodeCount = 0 To 16
+        For deviceIndex = 0 To 16
             ' Writes each queried name straight into frmCM_64.DeviceName, so it holds the last one
             ' queried until Select overwrites it.
-            errCode = DioQueryDeviceName(nodeCount, frmCM_64.DeviceName, Errstr)
+            errCode = DioQueryDeviceName(deviceIndex, frmCM_64.DeviceName, productName)
             If errCode <> DIO_ERR_SUCCESS Then
                 Exit For
             End If
 
-            errCode = DioGetDeviceInfo(Errstr, 0, nodeType, 0, 0)
+            errCode = DioGetDeviceInfo(productName, 0, deviceType, 0, 0)
             If errCode <> DIO_ERR_SUCCESS Then
                 Exit For
             End If
 
-            If nodeType = 6 Then
+            If deviceType = 6 Then
                 listitem = DeviceListView.Items.Add(frmCM_64.DeviceName)
-                listitem.SubItems.Add(Errstr)
+                listitem.SubItems.Add(productName)
             End If
-        Next nodeCount
+        Next deviceIndex
 
         ' Preselecting the first row lets Select work without a click.
         If DeviceListView.Items.Count <> 0 Then
